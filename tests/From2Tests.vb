@@ -8,6 +8,13 @@ Public Class From2Tests
         Return list
     End Function
 
+    ''' <summary>Shows the list, selects item (Nothing: no entry) and double-clicks the list as the user would.</summary>
+    Private Sub DoubleClickEntry(ByVal item As String)
+        Dim box = Find(Of ListBox)(ShowList(), "Listbox1")
+        box.SelectedItem = item
+        Raise(box, "OnMouseDoubleClick", New MouseEventArgs(MouseButtons.Left, 2, 5, 5, 0))
+    End Sub
+
     Private Shared Function Listed(ByVal list As Form) As String()
         Return Find(Of ListBox)(list, "Listbox1").Items.Cast(Of String)().Select(Function(f) Path.GetFullPath(f)).OrderBy(Function(f) f).ToArray()
     End Function
@@ -50,11 +57,8 @@ Public Class From2Tests
     <Fact>
     Public Sub DoubleClickOpensTheSelectedFileAsAStampSizedToTheImage()
         Dim a As String = WriteImage("a.png", 100, 80)
-        Dim list = ShowList()
-        Dim box = Find(Of ListBox)(list, "Listbox1")
-        box.SelectedItem = a
 
-        Raise(box, "OnMouseDoubleClick", New MouseEventArgs(MouseButtons.Left, 2, 5, 5, 0))
+        DoubleClickEntry(a)
 
         Dim stamp = Assert.Single(OpenStamps())
         Assert.Equal(a, Find(Of TextBox)(stamp, "TextBox1").Text)
@@ -64,11 +68,8 @@ Public Class From2Tests
     <Fact>
     Public Sub DoubleClickWithNothingSelectedOpensNoStamp()
         WriteImage("a.png", 100, 80)
-        Dim list = ShowList()
-        Dim box = Find(Of ListBox)(list, "Listbox1")
-        box.SelectedIndex = -1
 
-        Raise(box, "OnMouseDoubleClick", New MouseEventArgs(MouseButtons.Left, 2, 5, 5, 0))
+        DoubleClickEntry(Nothing)
 
         Assert.Empty(OpenStamps())
     End Sub
@@ -77,11 +78,8 @@ Public Class From2Tests
     Public Sub DoubleClickOnAFileThatIsNoImageOpensAStampOfDesignerSize()
         Dim text As String = "./icons/note.txt"
         File.WriteAllText(text, "no image")
-        Dim list = ShowList()
-        Dim box = Find(Of ListBox)(list, "Listbox1")
-        box.SelectedItem = text
 
-        Raise(box, "OnMouseDoubleClick", New MouseEventArgs(MouseButtons.Left, 2, 5, 5, 0))
+        DoubleClickEntry(text)
 
         Dim stamp = Assert.Single(OpenStamps())
         Using designed As New WindowsApplication16.form1

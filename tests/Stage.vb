@@ -10,7 +10,7 @@ Public MustInherit Class Stage
     Implements IDisposable
 
     Private ReadOnly oldDirectory As String = Directory.GetCurrentDirectory()
-    Protected ReadOnly Folder As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
+    Private ReadOnly Folder As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
 
     Protected Sub New()
         Directory.CreateDirectory(Path.Combine(Folder, "icons"))
