@@ -24,13 +24,15 @@ Public Class form1
             img = New Bitmap(Me.TextBox1.Text)
 
             ' A 100x80 image gives a 120-wide, 120-tall window. If the file cannot be read as a
-            ' bitmap, the designer sizes stay.
+            ' bitmap, the window closes.
             Me.PictureBox1.Height = img.Height
             Me.PictureBox1.Width = img.Width
+            img.Dispose()
             Me.PictureBox1.ImageLocation = Me.TextBox1.Text
             Me.Height = (Me.PictureBox1.Height + 40)
             Me.Width = (Me.PictureBox1.Width + 20)
         Catch
+            Me.Close()
         End Try
 
     End Sub
@@ -93,6 +95,7 @@ Public Class form1
 
             Me.PictureBox1.Height = img.Height
             Me.PictureBox1.Width = img.Width
+            img.Dispose()
         Me.Height = (Me.PictureBox1.Height + 40)
         Me.Width = (Me.PictureBox1.Width + 20)
     End Sub

@@ -75,15 +75,12 @@ Public Class From2Tests
     End Sub
 
     <Fact>
-    Public Sub DoubleClickOnAFileThatIsNoImageOpensAStampOfDesignerSize()
+    Public Sub DoubleClickOnAFileThatIsNoImageLeavesNoStampOpen()
         Dim text As String = "./icons/note.txt"
         File.WriteAllText(text, "no image")
 
         DoubleClickEntry(text)
 
-        Dim stamp = Assert.Single(OpenStamps())
-        Using designed As New WindowsApplication16.form1
-            Assert.Equal(Find(Of PictureBox)(designed, "PictureBox1").Size, Find(Of PictureBox)(stamp, "PictureBox1").Size)
-        End Using
+        Assert.Empty(OpenStamps())
     End Sub
 End Class

@@ -37,7 +37,7 @@ Public MustInherit Class Stage
     End Sub
 
     Protected Shared Function OpenStamps() As List(Of WindowsApplication16.form1)
-        Return Application.OpenForms.OfType(Of WindowsApplication16.form1)().ToList()
+        Return Application.OpenForms.OfType(Of WindowsApplication16.form1)().Where(Function(f) Not f.IsDisposed).ToList()
     End Function
 
     Public Sub Dispose() Implements IDisposable.Dispose
